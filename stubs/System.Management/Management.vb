@@ -6,30 +6,31 @@ Imports System.IO
 
 Public Class ManagementClass
 
-    ' Each class's properties, with the name of the field or file that holds each value.
-    Private Shared ReadOnly Sources As New Dictionary(Of String, String(,))(StringComparer.OrdinalIgnoreCase) From {
+    ' Each class's properties, with the field of proc/cpuinfo or the file of sys/class/dmi/id that
+    ' holds each one's value.
+    Private Shared ReadOnly Classes As New Dictionary(Of String, String(,))(StringComparer.OrdinalIgnoreCase) From {
         {"Win32_Processor", {{"Name", "model name"}, {"Manufacturer", "vendor_id"}, {"NumberOfCores", "cpu cores"}, {"CurrentClockSpeed", "cpu MHz"}}},
         {"Win32_BaseBoard", {{"Manufacturer", "board_vendor"}, {"Product", "board_name"}, {"Version", "board_version"}, {"SerialNumber", "board_serial"}}}}
 
-    Private ReadOnly path As String
+    Private ReadOnly names As String(,)
 
     ' The class definition: its property names, with no values.
     Public ReadOnly Property Properties As PropertyDataCollection
 
     Public Sub New(path As String)
-        If Not Sources.ContainsKey(path) Then Throw New ArgumentException("Invalid class " & path)
-        Me.path = path
+        ' An unknown class throws, as it does in WMI.
+        names = Classes(path)
         Properties = Instance(Function(source) Nothing).Properties
     End Sub
 
     Public Function GetInstances() As ManagementObjectCollection
         Dim root As String = If(Environment.GetEnvironmentVariable("SYSTEMINFO_ROOT"), "/")
+        Dim dmi As String = Path.Combine(root, "sys/class/dmi/id")
         Dim instances As New ManagementObjectCollection
-        Dim dmi As String = IO.Path.Combine(root, "sys/class/dmi/id")
 
-        If Sources.Comparer.Equals(path, "Win32_Processor") Then
+        If names Is Classes("Win32_Processor") Then
             ' One block of "field : value" lines for each processor, the blocks apart by a blank line.
-            For Each block As String In File.ReadAllText(IO.Path.Combine(root, "proc/cpuinfo")).Split({vbLf & vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            For Each block As String In File.ReadAllText(Path.Combine(root, "proc/cpuinfo")).Split({vbLf & vbLf}, StringSplitOptions.RemoveEmptyEntries)
                 Dim fields As New Dictionary(Of String, String)
                 For Each line As String In block.Split(vbLf)
                     Dim colon As Integer = line.IndexOf(":")
@@ -39,7 +40,7 @@ Public Class ManagementClass
             Next
         ElseIf Directory.Exists(dmi) Then
             ' A file that can't be read makes its property's Value throw.
-            instances.Add(Instance(Function(file) IO.File.ReadAllText(IO.Path.Combine(dmi, file)).Trim()))
+            instances.Add(Instance(Function(source) File.ReadAllText(Path.Combine(dmi, source)).Trim()))
         End If
 
         Return instances
@@ -47,7 +48,6 @@ Public Class ManagementClass
 
     Private Function Instance(read As Func(Of String, Object)) As ManagementObject
         Dim mo As New ManagementObject
-        Dim names As String(,) = Sources(path)
         For i As Integer = 0 To names.GetUpperBound(0)
             Dim source As String = names(i, 1)
             mo.Properties.Add(New PropertyData(names(i, 0), Function() read(source)))
