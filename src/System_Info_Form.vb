@@ -52,28 +52,32 @@ Module wind32
         ' empty string.
         Try
 
-            Dim classIn As ManagementClass = New ManagementClass(stringIn)
-            Dim moc As ManagementObjectCollection = classIn.GetInstances
+            Using classIn As ManagementClass = New ManagementClass(stringIn), moc As ManagementObjectCollection = classIn.GetInstances
 
-            ' Property names are taken once from the class definition and reused for every
-            ' instance.
-            Dim mpc As PropertyDataCollection = classIn.Properties
+                ' Property names are taken once from the class definition and reused for every
+                ' instance.
+                Dim mpc As PropertyDataCollection = classIn.Properties
 
-            For Each mo As ManagementObject In moc
+                For Each mo As ManagementObject In moc
+                    Using mo
 
-                For Each p As PropertyData In mpc
+                        For Each p As PropertyData In mpc
 
-                    Try
-                        ' An unreadable property is skipped so the others still appear.
-                        build.AppendLine(p.Name & ":  " & mo.Properties(p.Name).Value)
-                    Catch
-                    End Try
+                            Try
+                                ' An unreadable property is skipped so the others still appear.
+                                build.AppendLine(p.Name & ":  " & mo.Properties(p.Name).Value)
+                            Catch
+                            End Try
 
+                        Next
+
+                    End Using
+
+                    ' A blank line separates instances, so two processors give two blocks.
+                    build.AppendLine()
                 Next
 
-                ' A blank line separates instances, so two processors give two blocks.
-                build.AppendLine()
-            Next
+            End Using
 
         Catch
 

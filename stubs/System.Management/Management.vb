@@ -5,6 +5,7 @@ Imports System.Collections.ObjectModel
 Imports System.IO
 
 Public Class ManagementClass
+    Inherits ComponentModel.Component
 
     ' Each class's properties, with the field of proc/cpuinfo or the file of sys/class/dmi/id that
     ' holds each one's value.
@@ -59,9 +60,15 @@ End Class
 
 Public Class ManagementObjectCollection
     Inherits List(Of ManagementObject)
+    Implements IDisposable
+
+    ' Nothing is held open: each value is read when it is asked for.
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
 End Class
 
 Public Class ManagementObject
+    Inherits ComponentModel.Component
     Public ReadOnly Property Properties As New PropertyDataCollection
 End Class
 
