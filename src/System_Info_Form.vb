@@ -45,14 +45,14 @@ Public Class SystemInfo
 End Class
 
 Module wind32
-    Public Function GetInfo(ByVal stringIn As String) As String
+    Public Function GetInfo(ByVal className As String) As String
         Dim build As StringBuilder = New StringBuilder(String.Empty)
 
         ' An unknown class name or a failed query returns whatever was built so far, possibly an
         ' empty string.
         Try
 
-            Using classIn As ManagementClass = New ManagementClass(stringIn), moc As ManagementObjectCollection = classIn.GetInstances
+            Using classIn As ManagementClass = New ManagementClass(className), moc As ManagementObjectCollection = classIn.GetInstances
 
                 ' Property names are taken once from the class definition and reused for every
                 ' instance.
