@@ -3,7 +3,6 @@ Imports System.Management
 
 Public Class SystemInfo
 
-    Private info As String
     Private TMEM As String = My.Computer.Info.TotalPhysicalMemory
     Private AMEM As String = My.Computer.Info.AvailablePhysicalMemory
     Private Sub MEM_btn_Click(sender As Object, e As EventArgs) Handles MEM_btn.Click
@@ -24,8 +23,7 @@ Public Class SystemInfo
     End Sub
 
     Private Sub CPU_btn_Click(sender As Object, e As EventArgs) Handles CPU_btn.Click
-        info = wind32.GetInfo("Win32_Processor")
-        MessageBox.Show("Processor information: " & info)
+        MessageBox.Show("Processor information: " & wind32.GetInfo("Win32_Processor"))
     End Sub
 
     Private Sub Request_btn_Click(sender As Object, e As EventArgs) Handles Request_btn.Click
@@ -39,8 +37,7 @@ Public Class SystemInfo
     End Sub
 
     Private Sub Board_btn_Click(sender As Object, e As EventArgs) Handles Board_btn.Click
-        info = wind32.GetInfo("Win32_BaseBoard")
-        MessageBox.Show("Motherboard information:" & info)
+        MessageBox.Show("Motherboard information:" & wind32.GetInfo("Win32_BaseBoard"))
     End Sub
 End Class
 
