@@ -43,7 +43,7 @@ End Class
 
 Module wind32
     Public Function GetInfo(ByVal className As String) As String
-        Dim build As StringBuilder = New StringBuilder(String.Empty)
+        Dim build As New StringBuilder
 
         ' An unknown class name or a failed query returns whatever was built so far, possibly an
         ' empty string.
