@@ -23,7 +23,7 @@ Public Class SystemInfo
     End Sub
 
     Private Sub CPU_btn_Click(sender As Object, e As EventArgs) Handles CPU_btn.Click
-        MessageBox.Show("Processor information: " & wind32.GetInfo("Win32_Processor"))
+        MessageBox.Show("Processor information: " & Wmi.GetInfo("Win32_Processor"))
     End Sub
 
     Private Sub Request_btn_Click(sender As Object, e As EventArgs) Handles Request_btn.Click
@@ -37,11 +37,11 @@ Public Class SystemInfo
     End Sub
 
     Private Sub Board_btn_Click(sender As Object, e As EventArgs) Handles Board_btn.Click
-        MessageBox.Show("Motherboard information:" & wind32.GetInfo("Win32_BaseBoard"))
+        MessageBox.Show("Motherboard information:" & Wmi.GetInfo("Win32_BaseBoard"))
     End Sub
 End Class
 
-Module wind32
+Module Wmi
     Public Function GetInfo(ByVal className As String) As String
         Dim build As New StringBuilder
 
